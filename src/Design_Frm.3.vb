@@ -385,7 +385,7 @@ Partial Public Class Design_Frm
             Sw.Close()
             Info_bar.Text = "New playlist saved"
             ' settext with Playlist
-            PlayNS = Split(FullFileName, "\").Last
+            PlayNS = IO.Path.GetFileName(FullFileName)
             ' Removes the six characters of ".SPlst" from the file name, so "Demo.SPlst" shows as
             ' "Demo"; Opslaan_Config later appends the extension again.
             ListName.Text = Microsoft.VisualBasic.Left(PlayNS, Len(PlayNS) - 6)
@@ -577,7 +577,7 @@ Partial Public Class Design_Frm
 
                 ' Always settext with Playlist
                 Dim PlayNS As String
-                PlayNS = Split(FullFileName, "\").Last
+                PlayNS = IO.Path.GetFileName(FullFileName)
                 ListName.Text = Microsoft.VisualBasic.Left(PlayNS, Len(PlayNS) - 6)
                 ' Proces now done result
 
@@ -610,7 +610,7 @@ Partial Public Class Design_Frm
         OpenPlaylist.FileName = ""
         If OpenPlaylist.ShowDialog() = DialogResult.OK Then
             FullFileName = OpenPlaylist.FileName
-            PlayNS = Split(FullFileName, "\").Last
+            PlayNS = IO.Path.GetFileName(FullFileName)
 
 
             If Inladen_Playlist(FullFileName) Then
@@ -637,7 +637,7 @@ Partial Public Class Design_Frm
         SavePlaylist.Title = "Save Playlist file"
         If SavePlaylist.ShowDialog() = DialogResult.OK Then
             FullFileName = SavePlaylist.FileName
-            PlayNS = Split(FullFileName, "\").Last
+            PlayNS = IO.Path.GetFileName(FullFileName)
             If Opslaan_Playlist(FullFileName) Then
                 Opslaan_Config(Programpath & "\" & Confignm)
             Else

@@ -363,7 +363,7 @@ Partial Public Class Design_Frm
             ' Strips the folder and the six-character ".SPlst" extension, so
             ' "C:\Lists\Morning.SPlst" is stored as "Morning". The run code rebuilds Ppath & name
             ' & ".SPlst".
-            temp = Split(OpenPlstForSch.FileName, "\").Last
+            temp = IO.Path.GetFileName(OpenPlstForSch.FileName)
             PlaylistName.Text = Microsoft.VisualBasic.Left(temp, Microsoft.VisualBasic.Len(temp) - 6)
         End If
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class Design_Frm
             ' A file holding only the header leaves the grid empty, so this index throws and the
             ' load is reported as failed.
             DataMatrix.Rows(DataMatrix.RowCount - 1).Selected = True
-            SchName = Split(FullFileName, "\").Last
+            SchName = IO.Path.GetFileName(FullFileName)
             ' Strips the five-character ".SPsc" extension for display.
             ScheduleName.Text = Microsoft.VisualBasic.Left(SchName, Microsoft.VisualBasic.Len(SchName) - 5)
             Info_bar.Text = "Schedule succesfully loaded"
@@ -452,7 +452,7 @@ Partial Public Class Design_Frm
                     Next
                     SW.Close()
                     Info_bar.Text = "Schedule is saved"
-                    SchName = Split(FullFileName, "\").Last
+                    SchName = IO.Path.GetFileName(FullFileName)
                     ScheduleName.Text = Microsoft.VisualBasic.Left(SchName, Microsoft.VisualBasic.Len(SchName) - 5)
                 Catch ex As Exception
                     Info_bar.Text = "Failed: Schedule NOT saved!"
