@@ -266,9 +266,8 @@ Partial Public Class Design_Frm
         myPaginanr = Paginanr.Text
 
 
-        ' The shifting is done only when the selected page is above 1; for page 1 the blanking
-        ' below works on page 1 itself.
-        If myPaginanr > 1 Then
+        ' Every later page moves back one slot, page 1 included.
+        If myPaginanr >= 1 Then
             Do While myPaginanr < CInt(TotaalPaginas.Text)
                 ' if not last page then
                 ' Shift every page back with 1
