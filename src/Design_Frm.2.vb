@@ -106,6 +106,7 @@ Partial Public Class Design_Frm
 
         Dim bmpX As Bitmap
         bmpX = New Bitmap(OutputScreen.OutputBox.Size.Width, OutputScreen.OutputBox.Size.Height)
+        If OutputScreen.OutputBox.Image IsNot Nothing Then OutputScreen.OutputBox.Image.Dispose()
         OutputScreen.OutputBox.Image = bmpX
         Dim g As Graphics = Graphics.FromImage(bmpX)
         Dim BmpP As Bitmap
@@ -259,6 +260,7 @@ Partial Public Class Design_Frm
                 If knoppen.Count = 1 Then
                     PixBut = knoppen(0)
                     UserLayout.Controls.Remove(PixBut)
+                    PixBut.Dispose()
                 End If
             Next
             iB -= 1
@@ -273,6 +275,7 @@ Partial Public Class Design_Frm
                 If knoppen.Count = 1 Then
                     PixBut = knoppen(0)
                     UserLayout.Controls.Remove(PixBut)
+                    PixBut.Dispose()
                 End If
             Next
             iC -= 1
@@ -296,10 +299,10 @@ Partial Public Class Design_Frm
         If SizeW.Text > 200 Then SizeW.Text = 200
         ScreenSizeX = Int(SizeW.Text)
         ' Buttons must exist at the new size before DoDraw looks them up, and the output window is
-        ' resized afterwards.
+        ' resized before DoDraw sizes its bitmap from it.
         CheckPixelButtons()
-        Me.DoDraw()
         RefreshOutputScreen(0)
+        Me.DoDraw()
         Info_bar.Text = "Output width changed"
     End Sub
 
@@ -312,8 +315,8 @@ Partial Public Class Design_Frm
         If SizeH.Text > 200 Then SizeH.Text = 200
         ScreenSizeY = Int(SizeH.Text)
         CheckPixelButtons()
-        Me.DoDraw()
         RefreshOutputScreen(0)
+        Me.DoDraw()
         Info_bar.Text = "Output height changed"
     End Sub
 
@@ -477,16 +480,18 @@ Partial Public Class Design_Frm
     End Sub
 
     ''' <summary>
-    ''' Shared by all three colour boxes: empty text becomes "0" and values are clamped to 0-255.
+    ''' Shared by all three colour boxes: empty or non-numeric text becomes "0" and values are
+    ''' clamped to 0-255.
     ''' Each rewrite re-raises this handler before the swatch colour is set from the three values.
     ''' </summary>
     Private Sub ColorValue_Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B_Value.TextChanged, G_Value.TextChanged, R_Value.TextChanged
 
         Dim Maketransparent As Integer = 255
+        Dim number As Integer
 
-        If R_Value.Text = "" Then R_Value.Text = "0"
-        If G_Value.Text = "" Then G_Value.Text = "0"
-        If B_Value.Text = "" Then B_Value.Text = "0"
+        If Not Int32.TryParse(R_Value.Text, number) Then R_Value.Text = "0"
+        If Not Int32.TryParse(G_Value.Text, number) Then G_Value.Text = "0"
+        If Not Int32.TryParse(B_Value.Text, number) Then B_Value.Text = "0"
 
         If CInt(R_Value.Text) > 255 Then R_Value.Text = "255"
         If CInt(G_Value.Text) > 255 Then G_Value.Text = "255"
@@ -512,7 +517,8 @@ Partial Public Class Design_Frm
     ''' bar back at 30, the same mapping as the scroll handler.
     ''' </summary>
     Private Sub Brightness_value_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Brightness_value.TextChanged, Brightness_value.Leave
-        If Brightness_value.Text = "" Then Brightness_value.Text = "0"
+        Dim number As Integer
+        If Not Int32.TryParse(Brightness_value.Text, number) Then Brightness_value.Text = "0"
         If CInt(Brightness_value.Text) > 100 Then Brightness_value.Text = 100
         If CInt(Brightness_value.Text) < 0 Then Brightness_value.Text = 0
         Dim BrightnessDiff As Integer = CInt(Brightness_value.Text) - 100

@@ -51,7 +51,7 @@ Partial Public Class Design_Frm
         ' Empty or out-of-range page attributes are replaced in the shared arrays themselves, so
         ' simply viewing a page also repairs its stored defaults before the boxes below show them.
         If PHoldTime(WantedPaginaNr) = "" Or PHoldTime(WantedPaginaNr) Is Nothing Then PHoldTime(WantedPaginaNr) = "01:00"
-        If PEffect(WantedPaginaNr) < 0 Or PEffect(WantedPaginaNr) > EffectType.Items.Count Then PEffect(WantedPaginaNr) = 0
+        If PEffect(WantedPaginaNr) < 0 Or PEffect(WantedPaginaNr) >= EffectType.Items.Count Then PEffect(WantedPaginaNr) = 0
         If PEffectTime(WantedPaginaNr) = "" Or PEffectTime(WantedPaginaNr) Is Nothing Then PEffectTime(WantedPaginaNr) = "01:00"
 
         Hold_Timer.Text = PHoldTime(WantedPaginaNr)
@@ -119,6 +119,12 @@ Partial Public Class Design_Frm
             Btn_PgDn.Enabled = False
         Else
             Btn_PgDn.Enabled = True
+        End If
+
+        ' While EditModus(False) locks editing, as during playback, the paging buttons stay off.
+        If Paginanr.ReadOnly Then
+            Btn_PgUp.Enabled = False
+            Btn_PgDn.Enabled = False
         End If
 
         LoadPage(myPaginanr)
@@ -194,9 +200,9 @@ Partial Public Class Design_Frm
         ' Get data from screen
         myPaginanr = Paginanr.Text
         myTotaalPaginas = TotaalPaginas.Text
-        ' Insertion is refused once the selected page reaches 99, which keeps writes to
-        ' myTotaalPaginas + 1 inside the page arrays.
-        If myPaginanr < 99 Then
+        ' Insertion is refused once the selected page reaches 99 or the total reaches 100, which
+        ' keeps writes to myTotaalPaginas + 1 inside the page arrays.
+        If myPaginanr < 99 And myTotaalPaginas < 100 Then
 
             ' if not last page then
             ' Shift every page forward with 1
@@ -424,9 +430,10 @@ Partial Public Class Design_Frm
         Dim FileOk As Boolean
         Dim FileEffT As Boolean
         Dim FileHold As Boolean
+        Dim Sr As StreamReader = Nothing
         Try
 
-            Dim Sr As New StreamReader(FullFileName)
+            Sr = New StreamReader(FullFileName)
             StReadLine = Sr.ReadLine()
 
             ' Sample header
@@ -530,9 +537,8 @@ Partial Public Class Design_Frm
                     Next
                     StReadLine = Sr.ReadLine()
                 Next
-                ' A page block must end in "----"; otherwise reading stops and the corrupt message
-                ' is shown, although the later success branch still runs when the header values
-                ' were present.
+                ' A page block must end in "----"; otherwise reading stops, Counter stays at or
+                ' below TempPage and the load is refused below.
                 If StReadLine = "----" Then
                     StReadLine = Sr.ReadLine()
                     Counter = Counter + 1
@@ -546,9 +552,9 @@ Partial Public Class Design_Frm
             Loop
             Sr.Close()
 
-            ' Only the header's X, Y, OX and OY values decide whether the load is accepted; Pages
-            ' and Screen may be absent.
-            If TempX <> "" And TempY <> "" And TempOX <> "" And TempOY <> "" Then
+            ' The load is accepted when the header's X, Y, OX and OY values were found and all
+            ' Pages page blocks were read; Pages and Screen may be absent.
+            If TempX <> "" And TempY <> "" And TempOX <> "" And TempOY <> "" And Counter > TempPage Then
                 ScreenName.Text = TempName
                 Paginanr.Text = 1
                 TotaalPaginas.Text = CStr(TempPage)
@@ -590,6 +596,7 @@ Partial Public Class Design_Frm
             End If
 
         Catch ex As Exception
+            If Sr IsNot Nothing Then Sr.Close()
             Info_bar.Text = "Failed: Playlist NOT loaded!"
             Return False
         End Try

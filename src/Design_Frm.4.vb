@@ -292,13 +292,13 @@ Partial Public Class Design_Frm
     End Sub
     Private Sub Btn_Save_Sch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save_Sch.Click
         Dim Thisrow As DataGridViewRow
-        ' On an empty grid, Save acts as Add, because there is no current row to overwrite.
-        If DataMatrix.RowCount = 0 Then
+        ' With no row selected, as on an empty grid, Save acts as Add, because there is no shown
+        ' row to overwrite.
+        If DataMatrix.SelectedRows.Count = 0 Then
             Btn_Add_Sch.PerformClick()
         Else
-            ' Writes into CurrentRow, the row with the focus cell, which need not be the selected
-            ' row that SetEditValues reads.
-            Thisrow = DataMatrix.Rows(DataMatrix.CurrentRow.Index)
+            ' Writes into the selected row, the one that SetEditValues shows.
+            Thisrow = DataMatrix.SelectedRows(0)
             Thisrow.Cells(0).Value = Ch_Monday.Checked
             Thisrow.Cells(1).Value = Ch_Teusday.Checked
             Thisrow.Cells(2).Value = Ch_Wedness.Checked
@@ -314,9 +314,9 @@ Partial Public Class Design_Frm
     End Sub
 
     Private Sub Btn_Del_Sch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Del_Sch.Click
-        ' Removes the focused row, then refreshes the edit controls from whatever selection
-        ' remains.
-        DataMatrix.Rows.Remove(DataMatrix.CurrentRow)
+        ' Removes the selected row, the one the edit controls show, if there is one, then refreshes
+        ' the edit controls from whatever selection remains.
+        If DataMatrix.SelectedRows.Count > 0 Then DataMatrix.Rows.Remove(DataMatrix.SelectedRows(0))
         SetEditValues()
     End Sub
 
@@ -328,8 +328,9 @@ Partial Public Class Design_Frm
     End Sub
     Private Sub Sch_Brightness_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sch_Brightness.TextChanged
         ' Setting Text here raises TextChanged again, so the clamp settles in a second pass. For
-        ' example, "150" becomes "100", and an emptied box becomes "100".
-        If Sch_Brightness.Text = "" Then Sch_Brightness.Text = "100"
+        ' example, "150" becomes "100", and an emptied or non-numeric box becomes "100".
+        Dim number As Integer
+        If Not Int32.TryParse(Sch_Brightness.Text, number) Then Sch_Brightness.Text = "100"
         If CInt(Sch_Brightness.Text) > 100 Then Sch_Brightness.Text = "100"
         If CInt(Sch_Brightness.Text) < 0 Then Sch_Brightness.Text = "0"
     End Sub
@@ -347,10 +348,12 @@ Partial Public Class Design_Frm
     End Function
     Private Sub TimeInandOut_CheckTime(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeIn.Leave
         ' Blanks are padded first so the parse has both parts. The result is then rewritten in
-        ' 24-hour HH:mm form, for example "9:05" becomes "09:05". Zero-padded text keeps the
-        ' string sort on column 7 in time order.
+        ' 24-hour HH:mm form, for example "9:05" becomes "09:05", and a time that does not parse,
+        ' such as "25:00", becomes "00:00". Zero-padded text keeps the string sort on column 7 in
+        ' time order.
         TimeIn.Text = CheckSpacesInTime(TimeIn.Text)
-        Dim Time As DateTime = Convert.ToDateTime(TimeIn.Text)
+        Dim Time As DateTime
+        DateTime.TryParse(TimeIn.Text, Time)
         TimeIn.Text = Time.ToString("HH:mm")
     End Sub
     Private Sub Btn_SearchPlst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_SearchPlst.Click
@@ -379,6 +382,7 @@ Partial Public Class Design_Frm
         Dim Line = ""
         Dim SchName As String = ""
         Dim SchVal(11) As String
+        Dim SR As System.IO.StreamReader = Nothing
         ' Removes rows from the end until the grid is empty, so a failed read still leaves an
         ' empty grid.
         While Not DataMatrix.RowCount = 0
@@ -386,7 +390,7 @@ Partial Public Class Design_Frm
             DataMatrix.Rows.Remove(DataMatrix.CurrentRow)
         End While
         Try
-            Dim SR As New System.IO.StreamReader(FullFileName)
+            SR = New System.IO.StreamReader(FullFileName)
             Line = SR.ReadLine
             ' The second read discards the header line that Btn_SaveSchedule_Click writes first.
             Line = SR.ReadLine
@@ -408,6 +412,7 @@ Partial Public Class Design_Frm
             DataMatrix.Sort(DataMatrix.Columns.Item(7), System.ComponentModel.ListSortDirection.Ascending)
             Return True
         Catch ex As Exception
+            If SR IsNot Nothing Then SR.Close()
             Info_bar.Text = "Schedule load FAILED!"
             Return False
         End Try
@@ -475,7 +480,7 @@ Partial Public Class Design_Frm
         Dim FoundedSchedule As String = ""
         Dim row As Integer
         Dim Thisrow As DataGridViewRow
-        Dim StartTime As DateTime = Convert.ToDateTime("00:00")
+        Dim StartTime As DateTime = DateTime.MinValue
         Dim Found As Boolean = False
         Dim FoundOnProperDay As Boolean = False
         Dim RowDay As Integer = (Now.DayOfWeek + 6) Mod 7
@@ -490,8 +495,8 @@ Partial Public Class Design_Frm
                     If Thisrow.Cells(RowDay).Value = True Then
                         If FoundOnProperDay Then
                             ' On earlier days there is no limit against Now, so the latest start
-                            ' time of that day wins. The strict comparison with the 00:00 seed
-                            ' means a row at exactly 00:00 never qualifies.
+                            ' time of that day wins. The seed lies before 00:00, so a row at
+                            ' exactly 00:00 qualifies too.
                             If Convert.ToDateTime(StartTime) < Convert.ToDateTime(Thisrow.Cells(7).Value) Then
                                 StartTime = Thisrow.Cells(7).Value
                                 FoundedSchedule = Thisrow.Cells(8).Value
@@ -588,8 +593,8 @@ Partial Public Class Design_Frm
     End Sub
     ''' <summary>
     ''' If nothing is due, or the due name equals RunPlaylist, the current playlist keeps running. A
-    ''' failed load leaves RunPlaylist unchanged, so the next tick tries again. Unlike the start
-    ''' path, this path does not start PlayTimer.
+    ''' failed load leaves RunPlaylist unchanged, so the next tick tries again. Like the start path,
+    ''' a load starts PlayTimer, so a playlist that falls due after a start with nothing due plays.
     ''' </summary>
     Private Sub Schedule_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Schedule_Timer.Tick
         Dim SchedulePlaylist As String = ""
@@ -601,8 +606,10 @@ Partial Public Class Design_Frm
                 If Inladen_Playlist(Ppath & SchedulePlaylist & ".SPlst") Then
                     RunPlaylist = SchedulePlaylist
                     LoadPage(RunPage)
+                    PlayTimer.Start()
                     RefreshOutputScreen(1)
                     DoDraw()
+                    BtnOutput.BackColor = Color.OrangeRed
                     Info_bar.Text = "Schedule - " & SchedulePlaylist & " running"
                 End If
             End If

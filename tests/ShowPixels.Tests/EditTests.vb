@@ -42,6 +42,8 @@ Public Module EditTests
         Form.G_Value.Text = ""
         Form.B_Value.Text = "-3"
         Expect(Form.R_Value.Text & "," & Form.G_Value.Text & "," & Form.B_Value.Text, "255,0,0", "clamped boxes")
+        Form.G_Value.Text = "x"
+        Expect(Form.G_Value.Text, "0", "non-number colour")
         Form.B_Value.Text = "7"
         Expect(Form.ColorExample.BackColor, Color.FromArgb(255, 0, 7), "swatch")
         Form.ColorDialog1.Color = Color.FromArgb(10, 20, 30)
@@ -71,6 +73,8 @@ Public Module EditTests
         Dim Form = StartProgram()
         Form.Brightness_value.Text = "150"
         Expect(Form.Brightness_value.Text & "/" & Form.Brightnessbar.Value, "100/0", "box above 100")
+        Form.Brightness_value.Text = "-"
+        Expect(Form.Brightness_value.Text, "0", "non-number brightness")
         Form.Brightness_value.Text = "30"
         Expect(Form.Brightnessbar.Value, 70, "bar from the box")
         Expect(CType(Output().OutputBox.Image, Bitmap).GetPixel(0, 0).A, 76, "output redrawn")
@@ -108,5 +112,9 @@ Public Module EditTests
         Form.Paginanr.Text = "1"
         Form.Btn_DelPage.PerformClick()
         Expect(Form.Paginanr.Text & "/" & Form.TotaalPaginas.Text & " " & Form.Hold_Timer.Text, "1/1 00:03", "page 1 deleted")
+        File.WriteAllText(Path.Combine(Work, "Full.SPlst"), "X=1" & vbCrLf & "Y=1" & vbCrLf & "OX=0" & vbCrLf & "OY=0" & vbCrLf & "Pages=100" & vbCrLf & "----" & vbCrLf & String.Concat(Enumerable.Repeat("0," & vbCrLf & "----" & vbCrLf, 100)))
+        ClickWithFile(Form.Btn_LoadList, Path.Combine(Work, "Full.SPlst"))
+        Form.Btn_NewPage.PerformClick()
+        Expect(Form.Paginanr.Text & "/" & Form.TotaalPaginas.Text & " " & Form.Info_bar.Text, "1/100 Maximum pages reached!", "insert at 100 pages")
     End Sub
 End Module

@@ -20,6 +20,8 @@ Public Module OutputTests
         Expect(Image.GetPixel(0, 0), Color.FromArgb(255, 0, 0, 0), "other cell")
         Form.Brightness_value.Text = "50"
         Expect(CType(Output().OutputBox.Image, Bitmap).GetPixel(1, 0).A, 127, "alpha at brightness 50, 50 * 2.55 rounded down")
+        Form.SizeW.Text = "6"
+        Expect(Output().OutputBox.Image.Size, New Size(6, 3), "image after widening")
         Form.BtnOutput.PerformClick()
         Expect(Output().Visible, False, "output hidden")
     End Sub

@@ -13,11 +13,16 @@ Public Module ScheduleTests
         Form.Btn_Schedule.PerformClick()
         Expect(Form.Schedular.Visible, True, "schedule panel")
         Form.Ch_Monday.Checked = True
+        Form.TimeIn.Text = "2500"
+        Raise(Form.TimeIn, "OnLeave")
+        Expect(Form.TimeIn.Text, "00:00", "hour above 23")
         Form.TimeIn.Text = "7"
         Raise(Form.TimeIn, "OnLeave")
         Expect(Form.TimeIn.Text, "07:00", "padded time")
         Form.Sch_Brightness.Text = "150"
         Expect(Form.Sch_Brightness.Text, "100", "brightness above 100")
+        Form.Sch_Brightness.Text = "-"
+        Expect(Form.Sch_Brightness.Text, "100", "non-number brightness")
         File.WriteAllText(Path.Combine(Work, "Demo.SPlst"), "")
         ClickWithFile(Form.Btn_SearchPlst, Path.Combine(Work, "Demo.SPlst"))
         Expect(Form.PlaylistName.Text, "Demo", "playlist from the search")
@@ -29,8 +34,16 @@ Public Module ScheduleTests
         Form.Btn_Save_Sch.PerformClick()
         Expect(Form.DataMatrix.RowCount & " " & Row(0), "1 True,False,False,False,False,False,False,10:30,Demo,100", "saved row")
         Form.Btn_Add_Sch.PerformClick()
+        Form.TimeIn.Text = "1100"
+        Raise(Form.TimeIn, "OnLeave")
+        Form.Btn_Save_Sch.PerformClick()
+        Expect(Row(0) & " " & Form.DataMatrix.Rows(1).Cells(7).Value, "True,False,False,False,False,False,False,10:30,Demo,100 11:00", "saved into the shown row")
         Form.Btn_Del_Sch.PerformClick()
-        Expect(Form.DataMatrix.RowCount, 1, "rows after delete")
+        Expect(Form.DataMatrix.RowCount & " " & Row(0), "1 True,False,False,False,False,False,False,10:30,Demo,100", "shown row deleted")
+        Form.DataMatrix.CurrentCell = Form.DataMatrix.Rows(0).Cells(7)
+        Form.Btn_Del_Sch.PerformClick()
+        Form.Btn_Del_Sch.PerformClick()
+        Expect(Form.DataMatrix.RowCount, 0, "delete on an empty grid")
     End Sub
 
     Public Sub ScheduleFilesSaveLoadSortedAndRefuseEmptyOrHeaderOnly()
@@ -63,6 +76,9 @@ Public Module ScheduleTests
         Form.DataMatrix.Rows.RemoveAt(1)
         Expect(Form.CheckScheduleToRun(), "Late", "today's later row, as last week's")
         Expect(Form.Brightness_value.Text, "60", "brightness from the row")
+        Form.DataMatrix.Rows.Clear()
+        AddRow(Form, Today, "00:00", "Midnight")
+        Expect(Form.CheckScheduleToRun(), "Midnight", "today's row at 00:00")
     End Sub
 
     Public Sub RunScheduleLoadsPlaysShowsSwitchesAndStops()
@@ -80,5 +96,18 @@ Public Module ScheduleTests
         Form.Btn_RunSchedule.PerformClick()
         Expect(Form.Schedule_Timer.Enabled Or Form.PlayTimer.Enabled, False, "stopped")
         Expect(Form.Btn_Paint.Enabled, True, "editing unlocked")
+    End Sub
+
+    Public Sub RunScheduleWithNothingDueStartsPlayingWhenARowComesDue()
+        Dim Form = StartProgram()
+        Design_Frm.Ppath = Work & "\"
+        ClickWithFile(Form.Btn_SaveLst, Path.Combine(Work, "Demo.SPlst"))
+        AddRow(Form, -1, "00:01", "Demo")
+        Form.Btn_RunSchedule.PerformClick()
+        Expect(Form.PlayTimer.Enabled, False, "nothing due")
+        Form.DataMatrix.Rows(0).Cells(Today).Value = True
+        Expect(WaitFor(Function() Form.PlayTimer.Enabled, 3), True, "playing once due")
+        Expect(Form.BtnOutput.BackColor, Color.OrangeRed, "output on")
+        Form.Btn_RunSchedule.PerformClick()
     End Sub
 End Module
