@@ -20,7 +20,7 @@ Public Class ConfigScreen
             DatFile.Write("OY=" & Design_Frm.ScreenPosY & vbCrLf)
             DatFile.Write("Path=" & Design_Frm.Ppath & vbCrLf)
             ' If both startup boxes were checked, two Run/Start pairs would be written, and the
-            ' reader keeps the last, so Open would win; CheckedChanged keeps the two boxes
+            ' reader keeps the last, so Open would win; StartOptions_Click keeps the two boxes
             ' exclusive.
             If RunSchedulteAtStart.Checked Then
                 DatFile.Write("Run=" & "Start" & vbCrLf)
@@ -53,8 +53,8 @@ Public Class ConfigScreen
     '-----Read config from file-----
     Public Function Inladen_Config(FullFileName As String) As Object
         Dim Tmp As String = ""
-        Dim SchX As String = ""
-        Dim SchY As String = ""
+        Dim XSizeIn As String = ""
+        Dim YSizeIn As String = ""
         Dim OffX As String = ""
         Dim OffY As String = ""
         Dim Path As String = ""
@@ -75,8 +75,8 @@ Public Class ConfigScreen
             ' from the 3-character prefix.
             Do Until Tmp Is Nothing
 
-                If Strings.Left(Tmp, 2) = "X=" Then SchX = Strings.Right(Tmp, Len(Tmp) - 2)
-                If Strings.Left(Tmp, 2) = "Y=" Then SchY = Strings.Right(Tmp, Len(Tmp) - 2)
+                If Strings.Left(Tmp, 2) = "X=" Then XSizeIn = Strings.Right(Tmp, Len(Tmp) - 2)
+                If Strings.Left(Tmp, 2) = "Y=" Then YSizeIn = Strings.Right(Tmp, Len(Tmp) - 2)
                 If Strings.Left(Tmp, 3) = "OX=" Then OffX = Strings.Right(Tmp, Len(Tmp) - 3)
                 If Strings.Left(Tmp, 3) = "OY=" Then OffY = Strings.Right(Tmp, Len(Tmp) - 3)
                 If Strings.Left(Tmp, 5) = "Path=" Then Path = Strings.Right(Tmp, Len(Tmp) - 5)
@@ -94,9 +94,9 @@ Public Class ConfigScreen
 
             ' If any core key is missing or empty, nothing is applied and the function returns
             ' False.
-            If Not SchX = "" And Not SchY = "" And Not OffX = "" And Not OffY = "" And Not Path = "" Then
-                Design_Frm.ScreenSizeX = SchX
-                Design_Frm.ScreenSizeY = SchY
+            If Not XSizeIn = "" And Not YSizeIn = "" And Not OffX = "" And Not OffY = "" And Not Path = "" Then
+                Design_Frm.ScreenSizeX = XSizeIn
+                Design_Frm.ScreenSizeY = YSizeIn
                 Design_Frm.ScreenPosX = OffX
                 Design_Frm.ScreenPosY = OffY
                 Design_Frm.SizeW.Text = Design_Frm.ScreenSizeX
@@ -193,7 +193,7 @@ Public Class ConfigScreen
     ''' and below do not trigger a save. By the time Click fires, the clicked box has already
     ''' toggled its own state.
     ''' </summary>
-    Private Sub CheckedChanged(sender As Object, e As System.EventArgs) Handles RunSchedulteAtStart.Click, OpenAtStart.Click, ScreenOnAtStart.Click, RunAtStart.Click
+    Private Sub StartOptions_Click(sender As Object, e As System.EventArgs) Handles RunSchedulteAtStart.Click, OpenAtStart.Click, ScreenOnAtStart.Click, RunAtStart.Click
         ' Choosing the schedule clears "Open last Playlist" and its Run and Screen On options;
         ' those two are written only while OpenAtStart is checked.
         If sender.name = "RunSchedulteAtStart" And OpenAtStart.Checked Then

@@ -217,7 +217,7 @@ Partial Public Class Design_Frm
     ''' RunSchedulteAtStart while OpenAtStart is checked clears Open, Run and ScreenOn. Every click,
     ''' whether or not it changes anything, ends in a config save.
     ''' </summary>
-    Private Sub CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScreenOnAtStart.Click, RunAtStart.Click, OpenAtStart.Click, RunSchedulteAtStart.Click 'change schedule launch modus
+    Private Sub StartOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScreenOnAtStart.Click, RunAtStart.Click, OpenAtStart.Click, RunSchedulteAtStart.Click 'change schedule launch modus
         If sender.name = "RunSchedulteAtStart" And OpenAtStart.Checked = True Then
             RunSchedulteAtStart.Checked = True
             OpenAtStart.Checked = False
@@ -287,7 +287,7 @@ Partial Public Class Design_Frm
         End If
         Return True
     End Function
-    Private Sub DataMatrix_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataMatrix.CellClick
+    Private Sub DataMatrix_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataMatrix.CellClick
         SetEditValues()
     End Sub
     Private Sub Btn_Save_Sch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Save_Sch.Click
@@ -346,7 +346,7 @@ Partial Public Class Design_Frm
         If temp(1) = "" Or temp(1) = " " Or temp(1) = "  " Then FormatedTime(1) = "00" Else FormatedTime(1) = temp(1)
         Return FormatedTime(0) & ":" & FormatedTime(1)
     End Function
-    Private Sub TimeInandOut_CheckTime(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeIn.Leave
+    Private Sub TimeIn_CheckTime(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeIn.Leave
         ' Blanks are padded first so the parse has both parts. The result is then rewritten in
         ' 24-hour HH:mm form, for example "9:05" becomes "09:05", and a time that does not parse,
         ' such as "25:00", becomes "00:00". Zero-padded text keeps the string sort on column 7 in

@@ -20,26 +20,26 @@ Partial Public Class Design_Frm
         ' Pixel cells are found by name, "PX" plus row, underscore and column (for example
         ' PX3_12), searched through all nested controls, so the designer must have created
         ' controls with exactly that pattern for the current ScreenSizeX by ScreenSizeY.
-        Dim Uw_Object As String = ""
-        Dim Ux As Object = Nothing
+        Dim ControlnmString As String = ""
+        Dim PixBut As Object = Nothing
 
         Dim Uy As Integer
-        Dim Ux_Object As Object()
+        Dim knoppen As Object()
 
         For Uy = 1 To ScreenSizeY
-            For xx = 1 To ScreenSizeX
-                Uw_Object = "PX" & Uy & "_" & xx
-                Ux_Object = Me.Controls.Find(Uw_Object, True)
+            For Ux = 1 To ScreenSizeX
+                ControlnmString = "PX" & Uy & "_" & Ux
+                knoppen = Me.Controls.Find(ControlnmString, True)
 
                 ' Only do if the current object is not nothing
-                If Ux_Object.Count() = 1 And Not Ux_Object Is Nothing Then
-                    Ux = Ux_Object(0)
+                If knoppen.Count() = 1 And Not knoppen Is Nothing Then
+                    PixBut = knoppen(0)
                     ' A stored value of 0 is painted black directly; any other value goes through
                     ' IntegerToColor.
-                    If Pixels(WantedPaginaNr, Uy, xx) = 0 Then
-                        Ux.BackColor = Color.Black
+                    If Pixels(WantedPaginaNr, Uy, Ux) = 0 Then
+                        PixBut.BackColor = Color.Black
                     Else
-                        Ux.BackColor = IntegerToColor(Pixels(WantedPaginaNr, Uy, xx))
+                        PixBut.BackColor = IntegerToColor(Pixels(WantedPaginaNr, Uy, Ux))
 
                     End If
                 End If
@@ -132,11 +132,11 @@ Partial Public Class Design_Frm
     End Function
 
     ''' <summary>
-    ''' Although named TextChanged it handles Leave, so the hold time is stored only when focus
-    ''' leaves the box; the PlayTimer check keeps playback, which rewrites this box through
-    ''' LoadPage, from storing into the edited page.
+    ''' Handles Leave, so the hold time is stored only when focus leaves the box; the PlayTimer
+    ''' check keeps playback, which rewrites this box through LoadPage, from storing into the
+    ''' edited page.
     ''' </summary>
-    Private Sub Hold_Timer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hold_Timer.Leave
+    Private Sub Hold_Timer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Hold_Timer.Leave
         If Paginanr.Text <> "" And PlayTimer.Enabled = False Then PHoldTime(Paginanr.Text) = Hold_Timer.Text
     End Sub
 
@@ -146,7 +146,7 @@ Partial Public Class Design_Frm
         If Paginanr.Text <> "" And PlayTimer.Enabled = False Then PEffect(Paginanr.Text) = EffectType.SelectedIndex
     End Sub
 
-    Private Sub Effect_Timer_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Effect_Timer.Leave
+    Private Sub Effect_Timer_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Effect_Timer.Leave
         If Paginanr.Text <> "" And PlayTimer.Enabled = False Then PEffectTime(Paginanr.Text) = Effect_Timer.Text
     End Sub
 
