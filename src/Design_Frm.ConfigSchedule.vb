@@ -497,7 +497,7 @@ Partial Public Class Design_Frm
                             ' On earlier days there is no limit against Now, so the latest start
                             ' time of that day wins. The seed lies before 00:00, so a row at
                             ' exactly 00:00 qualifies too.
-                            If Convert.ToDateTime(StartTime) < Convert.ToDateTime(Thisrow.Cells(7).Value) Then
+                            If StartTime < Convert.ToDateTime(Thisrow.Cells(7).Value) Then
                                 StartTime = Thisrow.Cells(7).Value
                                 FoundedSchedule = Thisrow.Cells(8).Value
                                 Brightness_value.Text = Thisrow.Cells(9).Value
@@ -508,7 +508,7 @@ Partial Public Class Design_Frm
                             ' On today's pass a row must start before Now. For example, at
                             ' Wednesday 10:00 with rows Mon 08:00 A and Wed 12:00 B, B is skipped,
                             ' Tuesday has nothing, and A is returned.
-                            If (Convert.ToDateTime(StartTime) < Convert.ToDateTime(Thisrow.Cells(7).Value)) And (Convert.ToDateTime(Thisrow.Cells(7).Value) < Convert.ToDateTime(Now)) Then
+                            If (StartTime < Convert.ToDateTime(Thisrow.Cells(7).Value)) And (Convert.ToDateTime(Thisrow.Cells(7).Value) < Now) Then
                                 StartTime = Thisrow.Cells(7).Value
                                 FoundedSchedule = Thisrow.Cells(8).Value
                                 Brightness_value.Text = Thisrow.Cells(9).Value
@@ -534,7 +534,6 @@ Partial Public Class Design_Frm
     End Function
     Private Sub Btn_RunSchedule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_RunSchedule.Click
         Dim SchedulePlaylist As String
-        Dim FullFileName = ""
         ' Both timers and the play counters are reset before either branch, so starting and
         ' stopping both begin from a halted state.
         Schedule_Timer.Stop()

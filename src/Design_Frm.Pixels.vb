@@ -202,7 +202,7 @@ Partial Public Class Design_Frm
     ''' it using the previously recorded dimensions.
     ''' </summary>
     Private Function CheckPixelButtons()
-        Dim Knop As New Button
+        Dim Knop As Button
         Dim KnopHor As Integer = 3
         Dim KnopVer As Integer = 3
         Dim tmpSizeH As Integer

@@ -413,7 +413,6 @@ Partial Public Class Design_Frm
         Dim TempY As String = ""
         Dim TempOX As String = ""
         Dim TempOY As String = ""
-        Dim TempTP As String = ""
         Dim Counter As Integer = 0
         Dim TempPage As Integer = 0
         Dim TempName As String = ""
@@ -528,7 +527,6 @@ Partial Public Class Design_Frm
                 ' start adding rows
 
                 For x = 1 To CInt(TempY)
-                    TempRow = New String(100) {}
                     TempRow = Split(StReadLine, ",")
                     For Uy = 1 To CInt(TempX)
                         TempPixelValue = Convert.ToInt32(TempRow(Uy - 1), 16)
@@ -558,17 +556,12 @@ Partial Public Class Design_Frm
                 ScreenName.Text = TempName
                 Paginanr.Text = 1
                 TotaalPaginas.Text = CStr(TempPage)
-                TotaalPaginas.Text = CStr(TempPage)
                 ' ADD DATA INTO PLAYLIST
-                ReDim Pixels(100, 500, 500)
                 ' The arrays are replaced by the temporary ones, so the playlist arrays keep the
                 ' 100 by 500 by 500 bounds used while reading.
                 Pixels = TempPixel
-                ReDim PHoldTime(100)
                 PHoldTime = TempHT
-                ReDim PEffect(100)
                 PEffect = TempPHT
-                ReDim PEffectTime(100)
                 PEffectTime = TempET
 
                 ScreenSizeX = CInt(TempX)
@@ -608,7 +601,6 @@ Partial Public Class Design_Frm
     ''' </summary>
     Private Sub Btn_LoadList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_LoadList.Click
         Dim FullFileName As String = ""
-        Dim PlayNS As String = ""
 
         OpenPlaylist.Filter = "ShowPixel PlayList files | *.SPlst"
         OpenPlaylist.InitialDirectory = Ppath
@@ -616,7 +608,6 @@ Partial Public Class Design_Frm
         OpenPlaylist.FileName = ""
         If OpenPlaylist.ShowDialog() = DialogResult.OK Then
             FullFileName = OpenPlaylist.FileName
-            PlayNS = IO.Path.GetFileName(FullFileName)
 
 
             If Inladen_Playlist(FullFileName) Then
@@ -635,7 +626,6 @@ Partial Public Class Design_Frm
     ''' </summary>
     Private Sub Btn_SaveLst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_SaveLst.Click
         Dim FullFileName As String = ""
-        Dim PlayNS As String = ""
 
         SavePlaylist.FileName = ""
         SavePlaylist.Filter = "ShowPixel Playlist files | *.SPlst"
@@ -643,7 +633,6 @@ Partial Public Class Design_Frm
         SavePlaylist.Title = "Save Playlist file"
         If SavePlaylist.ShowDialog() = DialogResult.OK Then
             FullFileName = SavePlaylist.FileName
-            PlayNS = IO.Path.GetFileName(FullFileName)
             If Opslaan_Playlist(FullFileName) Then
                 Opslaan_Config(Programpath & "\" & Confignm)
             Else
