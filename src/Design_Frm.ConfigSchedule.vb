@@ -561,19 +561,7 @@ Partial Public Class Design_Frm
             ' The first check runs at once instead of waiting for the first tick.
             SchedulePlaylist = CheckScheduleToRun()
             If SchedulePlaylist <> "" Then
-                If Inladen_Playlist(Ppath & SchedulePlaylist & ".SPlst") Then
-                    ' RunPlaylist records the loaded name, so Schedule_Timer_Tick reloads only
-                    ' when the due playlist changes.
-                    RunPlaylist = SchedulePlaylist
-                    LoadPage(RunPage)
-                    PlayTimer.Start()
-                    RefreshOutputScreen(1)
-                    DoDraw()
-                    BtnOutput.BackColor = Color.OrangeRed
-                    Info_bar.Text = "Schedule - " & SchedulePlaylist & " running"
-                Else
-                    Info_bar.Text = "Playlistfile is corrupt"
-                End If
+                If Not PlaySchedulePlaylist(SchedulePlaylist) Then Info_bar.Text = "Playlistfile is corrupt"
             End If
         Else
             ' PlayTimer was stopped at the top, so stopping the schedule also halts playback.
@@ -591,9 +579,25 @@ Partial Public Class Design_Frm
         End If
     End Sub
     ''' <summary>
+    ''' Loads the due playlist from Ppath and plays it on the shown output, for the start and for
+    ''' each tick; False when the load fails. RunPlaylist records the loaded name, so
+    ''' Schedule_Timer_Tick reloads only when the due playlist changes.
+    ''' </summary>
+    Function PlaySchedulePlaylist(ByVal SchedulePlaylist As String) As Boolean
+        If Not Inladen_Playlist(Ppath & SchedulePlaylist & ".SPlst") Then Return False
+        RunPlaylist = SchedulePlaylist
+        LoadPage(RunPage)
+        PlayTimer.Start()
+        RefreshOutputScreen(1)
+        DoDraw()
+        BtnOutput.BackColor = Color.OrangeRed
+        Info_bar.Text = "Schedule - " & SchedulePlaylist & " running"
+        Return True
+    End Function
+    ''' <summary>
     ''' If nothing is due, or the due name equals RunPlaylist, the current playlist keeps running. A
-    ''' failed load leaves RunPlaylist unchanged, so the next tick tries again. Like the start path,
-    ''' a load starts PlayTimer, so a playlist that falls due after a start with nothing due plays.
+    ''' failed load leaves RunPlaylist unchanged, so the next tick tries again. A playlist that
+    ''' falls due after a start with nothing due starts playing here.
     ''' </summary>
     Private Sub Schedule_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Schedule_Timer.Tick
         Dim SchedulePlaylist As String = ""
@@ -601,17 +605,7 @@ Partial Public Class Design_Frm
         ShowTimeNow.Show()
         ShowTimeNow.Text = Now.ToString("ddd HH:mm:ss")
         If RunPlaylist <> SchedulePlaylist Then
-            If SchedulePlaylist <> "" Then
-                If Inladen_Playlist(Ppath & SchedulePlaylist & ".SPlst") Then
-                    RunPlaylist = SchedulePlaylist
-                    LoadPage(RunPage)
-                    PlayTimer.Start()
-                    RefreshOutputScreen(1)
-                    DoDraw()
-                    BtnOutput.BackColor = Color.OrangeRed
-                    Info_bar.Text = "Schedule - " & SchedulePlaylist & " running"
-                End If
-            End If
+            If SchedulePlaylist <> "" Then PlaySchedulePlaylist(SchedulePlaylist)
         End If
     End Sub
 #End Region
